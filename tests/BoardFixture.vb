@@ -11,7 +11,7 @@ Public Class BoardFixture
 
     Private ReadOnly board As Process
     Private ReadOnly received As New StringBuilder
-    Friend ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "rgbled-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "rgbled-" & Guid.NewGuid().ToString("N"))
     Private Shown As String
     Friend Shared ReadOnly ShiftJis As Encoding = Encoding.GetEncoding("Shift_JIS")
 

@@ -84,7 +84,8 @@ Public Class Form1Tests
                 form.SP_Bt1.PerformClick()
                 form.Bt_CL03.PerformClick()
                 Dim levels As String() = original(2).Split(","c)
-                Assert.Equal("250 " & String.Join(" ", levels.Skip(1)), board.WaitForFrames("250 " & String.Join(" ", levels.Skip(1))))
+                Dim frame As String = "250 " & String.Join(" ", levels.Skip(1))
+                Assert.Equal(frame, board.WaitForFrames(frame))
                 Assert.Equal(String.Join(",", levels.Skip(1)), form.TextBox2.Text)
                 Assert.Equal("250 , " & String.Join(" , ", levels.Skip(1)), form.TextBox1.Text)
 
