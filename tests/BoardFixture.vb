@@ -94,7 +94,7 @@ Public Class BoardFixture
         Return Take()
     End Function
 
-    Friend Shared Sub WaitFor(condition As Func(Of Boolean), Optional milliseconds As Integer = 5000)
+    Private Shared Sub WaitFor(condition As Func(Of Boolean), Optional milliseconds As Integer = 5000)
         Dim watch As Stopwatch = Stopwatch.StartNew()
         While Not condition() AndAlso watch.ElapsedMilliseconds < milliseconds
             Application.DoEvents()

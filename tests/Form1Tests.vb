@@ -4,6 +4,7 @@ Imports System.IO
 <Collection("Board")>
 Public Class Form1Tests
     Private ReadOnly board As BoardFixture
+    Private Shared ReadOnly ColorFile As String = Path.Combine("Button_Data", "color.txt")
 
     Public Sub New(board As BoardFixture)
         Me.board = board
@@ -16,7 +17,7 @@ Public Class Form1Tests
     End Function
 
     Private Shared Function ColorRows() As String()
-        Return File.ReadAllLines(Path.Combine("Button_Data", "color.txt"), BoardFixture.ShiftJis)
+        Return File.ReadAllLines(ColorFile, BoardFixture.ShiftJis)
     End Function
 
     <Fact>
@@ -91,7 +92,7 @@ Public Class Form1Tests
 
                 Dim changed As String() = CType(original.Clone(), String())
                 changed(2) = "群青,11,22,33"
-                File.WriteAllLines(Path.Combine("Button_Data", "color.txt"), changed, BoardFixture.ShiftJis)
+                File.WriteAllLines(ColorFile, changed, BoardFixture.ShiftJis)
                 form.Bt_Re1.PerformClick()
                 form.Bt_CL03.PerformClick()
                 Assert.Equal("250 11 22 33", board.WaitForFrames("250 11 22 33"))
@@ -101,7 +102,7 @@ Public Class Form1Tests
                 Assert.Equal("群青", restarted.Bt_CL03.Text)
             End Using
         Finally
-            File.WriteAllLines(Path.Combine("Button_Data", "color.txt"), original, BoardFixture.ShiftJis)
+            File.WriteAllLines(ColorFile, original, BoardFixture.ShiftJis)
         End Try
     End Sub
 
