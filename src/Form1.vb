@@ -18,12 +18,15 @@ Public Class Form1
         Dim Zurasu1 As Integer = 0
         Me1_1 = 0
         Dim currentRow As String()
-        While Not Reader.EndOfData
-            currentRow = Reader.ReadFields()
-            Zurasu1 = currentRow.Length
-            Me1_1 += 1                              'サイズ取得
-        End While
-        Reader.Close()
+        Try
+            While Not Reader.EndOfData
+                currentRow = Reader.ReadFields()
+                Zurasu1 = currentRow.Length
+                Me1_1 += 1                              'サイズ取得
+            End While
+        Finally
+            Reader.Close()
+        End Try
         Zurasu1 -= 1
         ' Inclusive bounds leave one spare empty row after the data.
         ReDim Memori1(Zurasu1, Me1_1)
@@ -31,15 +34,18 @@ Public Class Form1
         Reader = New Microsoft.VisualBasic.FileIO.TextFieldParser _
            ("Button_Data\color.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
         Reader.SetDelimiters(",")
-        While Not Reader.EndOfData
-            currentRow = Reader.ReadFields()        'データ取得
-            Memori1(0, gyou1_1) = currentRow(0)     '色名
-            Memori1(1, gyou1_1) = currentRow(1)     '赤
-            Memori1(2, gyou1_1) = currentRow(2)     '青
-            Memori1(3, gyou1_1) = currentRow(3)     '緑
-            gyou1_1 += 1
-        End While
-        Reader.Close()
+        Try
+            While Not Reader.EndOfData
+                currentRow = Reader.ReadFields()        'データ取得
+                Memori1(0, gyou1_1) = currentRow(0)     '色名
+                Memori1(1, gyou1_1) = currentRow(1)     '赤
+                Memori1(2, gyou1_1) = currentRow(2)     '青
+                Memori1(3, gyou1_1) = currentRow(3)     '緑
+                gyou1_1 += 1
+            End While
+        Finally
+            Reader.Close()
+        End Try
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -148,11 +154,15 @@ Public Class Form1
     End Sub
 
     Private Sub Bt_Time1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_Time1.Click
-        ' The entry must be a positive whole number, since 0 gives Interval 0, which Timer
-        ' rejects.
-        Dim A1 As Integer = Tbox_T1Time.Text
-        Dim B1 As Integer = 10 * A1
-        Timer1.Interval = B1
+        ' The entry must be a positive whole number: any other, such as 0 (Interval 0, which Timer
+        ' rejects), shows the error and leaves the interval as it was.
+        Try
+            Dim A1 As Integer = Tbox_T1Time.Text
+            Dim B1 As Integer = 10 * A1
+            Timer1.Interval = B1
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "エラー")
+        End Try
 
     End Sub
 
@@ -361,7 +371,7 @@ Public Class Form1
         ' Timer2 is still reading them.
         If Bt_ST1.BackColor = Color.Lime Then
             MsgBox("プログラムを停止してから選択して下さい", MsgBoxStyle.OkOnly, "エラー")
-        Else
+        ElseIf LB1.SelectedIndex <> -1 Then
             Dim Filen1 As String = LB1.Text
             ' The path is rebuilt from the list text, so it resolves only while that text is the
             ' bare file name inside Color_Data.
@@ -376,12 +386,15 @@ Public Class Form1
             ' The first pass counts rows and keeps the field count of the last row, which sets the
             ' first bound of Memori2. Every row needs at least five fields or the fill below goes
             ' out of range.
-            While Not Reader.EndOfData
-                currentRow = Reader.ReadFields()
-                Zurasu1 = currentRow.Length
-                Me1_2 += 1                              'サイズ取得
-            End While
-            Reader.Close()
+            Try
+                While Not Reader.EndOfData
+                    currentRow = Reader.ReadFields()
+                    Zurasu1 = currentRow.Length
+                    Me1_2 += 1                              'サイズ取得
+                End While
+            Finally
+                Reader.Close()
+            End Try
             Zurasu1 -= 1
             ' ReDim bounds are inclusive, so the array holds one spare empty row after the data.
             ReDim Memori2(Zurasu1, Me1_2)
@@ -389,16 +402,19 @@ Public Class Form1
             Reader = New Microsoft.VisualBasic.FileIO.TextFieldParser _
                (Filen, System.Text.Encoding.GetEncoding("Shift_JIS"))
             Reader.SetDelimiters(",")
-            While Not Reader.EndOfData
-                currentRow = Reader.ReadFields()        'データ取得
-                Memori2(0, gyou1_1) = currentRow(0)     '色名    or  Time
-                Memori2(1, gyou1_1) = currentRow(1)     'デューティー比or反映時間
-                Memori2(2, gyou1_1) = currentRow(2)     '赤
-                Memori2(3, gyou1_1) = currentRow(3)     '青
-                Memori2(4, gyou1_1) = currentRow(4)     '緑
-                gyou1_1 += 1
-            End While
-            Reader.Close()
+            Try
+                While Not Reader.EndOfData
+                    currentRow = Reader.ReadFields()        'データ取得
+                    Memori2(0, gyou1_1) = currentRow(0)     '色名    or  Time
+                    Memori2(1, gyou1_1) = currentRow(1)     'デューティー比or反映時間
+                    Memori2(2, gyou1_1) = currentRow(2)     '赤
+                    Memori2(3, gyou1_1) = currentRow(3)     '青
+                    Memori2(4, gyou1_1) = currentRow(4)     '緑
+                    gyou1_1 += 1
+                End While
+            Finally
+                Reader.Close()
+            End Try
             ' A six-line file shows 5 here, which is the number of rows actually played.
             Tx_M2c.Text = Me1_2 - 1     'テキストボックスにデータワード数 - １表示
         End If
@@ -482,7 +498,7 @@ Public Class Form1
         ' Row 0 is never played, since the index wraps from the last row back to 1. The first line
         ' of a program file is therefore a header.
         Me1_3 += 1
-        If Me1_2 = Me1_3 Then
+        If Me1_3 >= Me1_2 Then
             Me1_3 = 1
         End If
 

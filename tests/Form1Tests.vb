@@ -44,6 +44,11 @@ Public Class Form1Tests
             form.Tbox_T1Time.Text = "20"
             form.Bt_Time1.PerformClick()
             Assert.Equal(200, form.Timer1.Interval)
+            For Each entry In {"abc", "0"}
+                form.Tbox_T1Time.Text = entry
+                Assert.StartsWith("エラー|", board.MessageOf(Sub() form.Bt_Time1.PerformClick()))
+                Assert.Equal(200, form.Timer1.Interval)
+            Next
         End Using
     End Sub
 
@@ -134,6 +139,8 @@ Public Class Form1Tests
                 form.LB1.SelectedIndex = form.LB1.FindStringExact("sample.txt")
                 Assert.Equal("Color_Data\sample.txt", form.TextBox3.Text)
                 Assert.Equal((File.ReadAllLines(Path.Combine("Color_Data", "sample.txt")).Length - 1).ToString(), form.Tx_M2c.Text)
+                form.LB1.SelectedIndex = -1
+                Assert.Equal("Color_Data\sample.txt", form.TextBox3.Text)
 
                 File.WriteAllLines(added, {"header,,,,", "1,1,0,0,0"}, BoardFixture.ShiftJis)
                 Assert.Equal(-1, form.LB1.FindStringExact("added.txt"))
