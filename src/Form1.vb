@@ -140,13 +140,13 @@ Public Class Form1
     ''' slider at 150 shows ON = 150, OFF = 50.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        by1 = TBar1.Value.ToString                  'バイト型based先頭値
+        by1 = TBar1.Value                           'バイト型based先頭値
         by2 = 200 - by1                             ' 〃　　反転
         Tx_t1_1.Text = "ON = " & by1 & " , OFF = " & by2
-        by3 = TBar2.Value.ToString                  'バイト型based先頭値
+        by3 = TBar2.Value                           'バイト型based先頭値
         by4 = 200 - by3                             ' 〃　　反転
         Tx_t1_2.Text = "ON = " & by3 & " , OFF = " & by4
-        by5 = TBar3.Value.ToString                  'バイト型based先頭値
+        by5 = TBar3.Value                           'バイト型based先頭値
         by6 = 200 - by5                             ' 〃　　反転
         Tx_t1_3.Text = "ON = " & by5 & " , OFF = " & by6
         ' SP2 sends only the three levels, so the OFF values are for display.
