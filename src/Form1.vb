@@ -105,9 +105,7 @@ Public Class Form1
         Tx_ADD2.Text = 50       'アドレス
         ' The unit is 10 ms, so 5 gives a 50 ms tick.
         Tbox_T1Time.Text = 5    'デフォルト値5 x 10ms = 50ms
-        Dim A1 As Integer = Tbox_T1Time.Text
-        Dim B1 As Integer = 10 * A1
-        Timer1.Interval = B1    '初期設定50msec設定
+        Timer1.Interval = 10 * CInt(Tbox_T1Time.Text)    '初期設定50msec設定
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -157,9 +155,7 @@ Public Class Form1
         ' The entry must be a positive whole number: any other, such as 0 (Interval 0, which Timer
         ' rejects), shows the error and leaves the interval as it was.
         Try
-            Dim A1 As Integer = Tbox_T1Time.Text
-            Dim B1 As Integer = 10 * A1
-            Timer1.Interval = B1
+            Timer1.Interval = 10 * CInt(Tbox_T1Time.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "エラー")
         End Try
@@ -313,9 +309,7 @@ Public Class Form1
             Dim TX_AAD2 As Byte = Tx_ADD2.Text  'アドレス宛先
             SerialPort1.Parity = IO.Ports.Parity.None
             Dim byteSend() As Byte = {250, TX_AAD, TX_AAD2, by1, by2, by3, by4, by5, by6}
-            Dim offset As Integer = 0
-            Dim count As Integer = byteSend.Length
-            SerialPort1.Write(byteSend, offset, count)
+            SerialPort1.Write(byteSend, 0, byteSend.Length)
         Catch ex As Exception
             Timer1.Enabled = False
             Button1.BackColor = Color.Red
@@ -335,9 +329,7 @@ Public Class Form1
             ' This is a four-byte frame: 250, then the three levels in by1, by3, by5 order. Slider
             ' levels stay at or below 200, so they never equal the leading 250.
             Dim byteSend() As Byte = {250, by1, by3, by5}
-            Dim offset As Integer = 0
-            Dim count As Integer = byteSend.Length
-            SerialPort1.Write(byteSend, offset, count)
+            SerialPort1.Write(byteSend, 0, byteSend.Length)
         Catch ex As Exception
             ' Stopping Timer1 keeps a failed write from raising a message box on every tick.
             Timer1.Enabled = False
@@ -372,10 +364,9 @@ Public Class Form1
         If Bt_ST1.BackColor = Color.Lime Then
             MsgBox("プログラムを停止してから選択して下さい", MsgBoxStyle.OkOnly, "エラー")
         ElseIf LB1.SelectedIndex <> -1 Then
-            Dim Filen1 As String = LB1.Text
             ' The path is rebuilt from the list text, so it resolves only while that text is the
             ' bare file name inside Color_Data.
-            Dim Filen As String = "Color_Data\" & Filen1
+            Dim Filen As String = "Color_Data\" & LB1.Text
             TextBox3.Text = Filen
             Dim Reader As New Microsoft.VisualBasic.FileIO.TextFieldParser _
             (Filen, System.Text.Encoding.GetEncoding("Shift_JIS"))
@@ -483,9 +474,7 @@ Public Class Form1
                 ' This is a nine-byte frame: 250, both addresses, then each level followed by 200
                 ' minus it. Levels 150, 0, 200 go out as 250, a1, a2, 150, 50, 0, 200, 200, 0.
                 Dim byteSend() As Byte = {250, TX_AAD, TX_AAD2, by1, by2, by3, by4, by5, by6}
-                Dim offset As Integer = 0
-                Dim count As Integer = byteSend.Length
-                SerialPort1.Write(byteSend, offset, count)
+                SerialPort1.Write(byteSend, 0, byteSend.Length)
             Catch ex As Exception
                 Bt_ST1.BackColor = Color.Red
                 Bt_ST1.Text = "プログラム停止"
