@@ -209,7 +209,7 @@ Public Class Form1
     ''' Sends row 0 of color.txt as by1, by3, by5. The text fields are converted to Byte, so each
     ''' must be a whole number from 0 to 255.
     ''' </summary>
-    Private Sub Bt_L01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL01.Click
+    Private Sub Bt_CL01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL01.Click
         'トラックバー第１条目設定　赤
         by1 = Memori1(1, 0)
         by3 = Memori1(2, 0)
@@ -218,7 +218,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L02_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL02.Click
+    Private Sub Bt_CL02_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL02.Click
         'トラックバー第１条目設定　緑
         by1 = Memori1(1, 1)
         by3 = Memori1(2, 1)
@@ -227,7 +227,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L03_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL03.Click
+    Private Sub Bt_CL03_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL03.Click
         'トラックバー第１条目設定　青
         by1 = Memori1(1, 2)
         by3 = Memori1(2, 2)
@@ -236,7 +236,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L04_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL04.Click
+    Private Sub Bt_CL04_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL04.Click
         'トラックバー第１条目設定　白
         by1 = Memori1(1, 3)
         by3 = Memori1(2, 3)
@@ -245,7 +245,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L05_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL05.Click
+    Private Sub Bt_CL05_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL05.Click
         'トラックバー第１条目設定　水色
         by1 = Memori1(1, 4)
         by3 = Memori1(2, 4)
@@ -254,7 +254,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L06_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL06.Click
+    Private Sub Bt_CL06_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL06.Click
         'トラックバー第１条目設定　ピンク
         by1 = Memori1(1, 5)
         by3 = Memori1(2, 5)
@@ -263,7 +263,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L07_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL07.Click
+    Private Sub Bt_CL07_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL07.Click
         'トラックバー第１条目設定　黄緑
         by1 = Memori1(1, 6)
         by3 = Memori1(2, 6)
@@ -272,7 +272,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L08_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL08.Click
+    Private Sub Bt_CL08_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL08.Click
         'トラックバー第１条目設定　紫
         by1 = Memori1(1, 7)
         by3 = Memori1(2, 7)
@@ -281,7 +281,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L09_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL09.Click
+    Private Sub Bt_CL09_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL09.Click
         'トラックバー第１条目設定　オレンジ
         by1 = Memori1(1, 8)
         by3 = Memori1(2, 8)
@@ -290,7 +290,7 @@ Public Class Form1
         SP2()
     End Sub
 
-    Private Sub Bt_L10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL10.Click
+    Private Sub Bt_CL10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_CL10.Click
         'トラックバー第１条目設定　黄
         by1 = Memori1(1, 9)
         by3 = Memori1(2, 9)
